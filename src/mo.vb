@@ -1,0 +1,6 @@
+''' <summary>
+''' About window, opened by Sobre > Organizador.
+''' </summary>
+Public Class mo
+
+End Class
