@@ -51,8 +51,8 @@ Public Class frmOrganiza
 
     ''' <summary>
     ''' Must run before btn2_Click opens temp.dat. It fills empty fields with placeholders so every
-    ''' column gets a value. When no file was picked (idno = 0), it writes the current picture to
-    ''' temp.dat so the save always has a file to read.
+    ''' column gets a value. When no file was picked (idno = 0), it writes the current picture, or
+    ''' nothing when the photo box is empty, to temp.dat so the save always has a file to read.
     ''' </summary>
     Public Sub tempValue()
         If tb2.TextLength = 0 Then
@@ -71,7 +71,9 @@ Public Class frmOrganiza
             ' Placeholder matches the tb6 mask "00/00/0000".
             tb6.Text = "00/00/0000"
         End If
-        If (idno = 0) Then
+        If (idno = 0) AndAlso pb1.Image Is Nothing Then
+            File.WriteAllBytes((Application.StartupPath + "\temp.dat"), New Byte() {})
+        ElseIf (idno = 0) Then
             pb1.Image.Save((Application.StartupPath + "\temp.dat"))
         End If
     End Sub
@@ -204,7 +206,11 @@ Public Class frmOrganiza
             ' GDI+ needs the stream to stay open for as long as the image made from it is in use.
             Dim ms As New System.IO.MemoryStream(img)
 
-            pb1.Image = Image.FromStream(ms)
+            If img.Length = 0 Then
+                pb1.Image = pb1.InitialImage
+            Else
+                pb1.Image = Image.FromStream(ms)
+            End If
 
             ' Hidden tb8 keeps the name as loaded, so an update still finds the row after tb1 is
             ' renamed.
@@ -290,7 +296,7 @@ Public Class frmOrganiza
                     tempValue()
 
                     Dim fs As New FileStream((Application.StartupPath + "\temp.dat"), FileMode.Open)
-                    Dim arr((fs.Length) + 1 - 1) As Byte
+                    Dim arr((fs.Length) - 1) As Byte
                     Dim SQL As String
                     Dim mn As OleDbCommand
                     Dim p1 As OleDbParameter
@@ -342,7 +348,7 @@ Public Class frmOrganiza
                     tempValue()
 
                     Dim fs As New FileStream((Application.StartupPath + "\temp.dat"), FileMode.Open)
-                    Dim arr((fs.Length) + 1 - 1) As Byte
+                    Dim arr((fs.Length) - 1) As Byte
                     Dim SQL As String
                     Dim cmd As OleDbCommand
                     Dim param As OleDbParameter
@@ -506,6 +512,7 @@ Public Class frmOrganiza
         dbtn.Enabled = False
         cb1.Enabled = False
         btn4.Visible = True
+        mno = 0
 
         formRefresh()
 
@@ -533,6 +540,7 @@ Public Class frmOrganiza
         dbtn.Enabled = False
         cb1.Enabled = False
         btn4.Visible = True
+        mno = 0
 
         formRefresh()
     End Sub
