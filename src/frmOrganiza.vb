@@ -71,10 +71,12 @@ Public Class frmOrganiza
             ' Placeholder matches the tb6 mask "00/00/0000".
             tb6.Text = "00/00/0000"
         End If
-        If (idno = 0) AndAlso pb1.Image Is Nothing Then
-            File.WriteAllBytes((Application.StartupPath + "\temp.dat"), New Byte() {})
-        ElseIf (idno = 0) Then
-            pb1.Image.Save((Application.StartupPath + "\temp.dat"))
+        If (idno = 0) Then
+            If pb1.Image Is Nothing Then
+                File.WriteAllBytes((Application.StartupPath + "\temp.dat"), New Byte() {})
+            Else
+                pb1.Image.Save((Application.StartupPath + "\temp.dat"))
+            End If
         End If
     End Sub
 
