@@ -81,7 +81,8 @@ Public Class frmOrganiza
     End Sub
 
     ''' <summary>
-    ''' The designer sets InitialImage to Nothing, so this leaves the photo box empty.
+    ''' The designer sets InitialImage to Nothing, so this leaves the photo box empty. idno = 0 drops a
+    ''' picked file along with it.
     ''' </summary>
     Public Sub limpaCampos()
         tb1.Clear()
@@ -92,6 +93,7 @@ Public Class frmOrganiza
         tb6.Clear()
 
         pb1.Image = pb1.InitialImage
+        idno = 0
     End Sub
 
     ''' <summary>
@@ -180,7 +182,7 @@ Public Class frmOrganiza
 
             limpaFormulario()
 
-            If con.State = ConnectionState.Closed Then
+            If con.State = ConnectionState.Open Then
                 con.Close()
             End If
 
@@ -230,6 +232,7 @@ Public Class frmOrganiza
             dbtn.Enabled = True
 
         Catch ex As Exception
+            con.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -413,8 +416,10 @@ Public Class frmOrganiza
     ''' </summary>
     Private Sub op1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles op1.FileOk
 
+        Dim previous As Image = img
         img = Image.FromFile(op1.FileName)
         pb1.Image = img
+        If previous IsNot Nothing Then previous.Dispose()
         pb1.SizeMode = PictureBoxSizeMode.StretchImage
         pb1.Image.Save((Application.StartupPath + "\temp.dat"), System.Drawing.Imaging.ImageFormat.Jpeg)
         str = op1.FileName

@@ -29,7 +29,13 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        ''' <summary>
+        ''' As in OleDb, opening a connection that is already open throws.
+        ''' </summary>
         Public Sub Open()
+            If State = ConnectionState.Open Then
+                Throw New InvalidOperationException("The connection is already open.")
+            End If
             Dim schema As String = Nothing
             If Not File.Exists(dataFile) Then
                 schema = File.ReadAllText(Path.ChangeExtension(dataFile, ".sql"))

@@ -77,10 +77,14 @@ Public Class FormTests
         form.nbtn1.PerformClick()
         form.tb1.Text = name
         If picture IsNot Nothing Then
-            form.op1.FileName = picture
-            GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.op1, {New ComponentModel.CancelEventArgs()})
+            Choose(picture)
         End If
         Assert.Equal({"dados salvos com sucesso"}, Save())
+    End Sub
+
+    Private Sub Choose(ByVal picture As String)
+        form.op1.FileName = picture
+        GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.op1, {New ComponentModel.CancelEventArgs()})
     End Sub
 
     Private Shared Function Picture() As String
@@ -110,6 +114,8 @@ Public Class FormTests
         form.tb1.Text = "Ana"
         form.tb5.Text = "ana@x.org"
         Save()
+        ' As a load that failed before its Close leaves it.
+        con.Open()
 
         Pick("Ana")
 
@@ -194,6 +200,14 @@ Public Class FormTests
         form.btn4.PerformClick()
         Save()
         Pick("Ana")
+
+        Assert.Null(form.pb1.Image)
+
+        form.nbtn1.PerformClick()
+        Choose(Picture())
+        form.btn3.PerformClick()
+        Add("Bia")
+        Pick("Bia")
 
         Assert.Null(form.pb1.Image)
     End Sub
