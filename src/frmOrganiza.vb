@@ -59,7 +59,7 @@ Public Class frmOrganiza
             tb2.Text = "----"
         End If
         If tb3.TextLength = 0 Then
-            tb3.Text = 0
+            tb3.Text = "0"
         End If
         If tb4.TextLength = 0 Then
             tb4.Text = "0"
@@ -73,9 +73,9 @@ Public Class frmOrganiza
         End If
         If (idno = 0) Then
             If pb1.Image Is Nothing Then
-                File.WriteAllBytes((Application.StartupPath + "\temp.dat"), New Byte() {})
+                File.WriteAllBytes(Application.StartupPath + "\temp.dat", New Byte() {})
             Else
-                pb1.Image.Save((Application.StartupPath + "\temp.dat"))
+                pb1.Image.Save(Application.StartupPath + "\temp.dat")
             End If
         End If
     End Sub
@@ -208,7 +208,7 @@ Public Class frmOrganiza
             img = dr("imagem")
 
             ' GDI+ needs the stream to stay open for as long as the image made from it is in use.
-            Dim ms As New System.IO.MemoryStream(img)
+            Dim ms As New MemoryStream(img)
 
             If img.Length = 0 Then
                 pb1.Image = pb1.InitialImage
@@ -300,8 +300,8 @@ Public Class frmOrganiza
                     ' Must come before opening temp.dat, since it may create that file.
                     tempValue()
 
-                    Dim fs As New FileStream((Application.StartupPath + "\temp.dat"), FileMode.Open)
-                    Dim arr((fs.Length) - 1) As Byte
+                    Dim fs As New FileStream(Application.StartupPath + "\temp.dat", FileMode.Open)
+                    Dim arr(fs.Length - 1) As Byte
                     Dim SQL As String
                     Dim mn As OleDbCommand
                     Dim p1 As OleDbParameter
@@ -331,7 +331,7 @@ Public Class frmOrganiza
                     MsgBox("dados salvos com sucesso")
                     ' temp.dat is rewritten by tempValue or op1_FileOk before the next save reads
                     ' it.
-                    File.Delete((Application.StartupPath + "\temp.dat"))
+                    File.Delete(Application.StartupPath + "\temp.dat")
                     ' Resets so the next save falls back to the picture box.
                     idno = 0
                     ' Cleared first because carregaDados appends.
@@ -352,8 +352,8 @@ Public Class frmOrganiza
                 If tb1.TextLength > 0 Then
                     tempValue()
 
-                    Dim fs As New FileStream((Application.StartupPath + "\temp.dat"), FileMode.Open)
-                    Dim arr((fs.Length) - 1) As Byte
+                    Dim fs As New FileStream(Application.StartupPath + "\temp.dat", FileMode.Open)
+                    Dim arr(fs.Length - 1) As Byte
                     Dim SQL As String
                     Dim cmd As OleDbCommand
                     Dim param As OleDbParameter
@@ -421,7 +421,7 @@ Public Class frmOrganiza
         pb1.Image = img
         If previous IsNot Nothing Then previous.Dispose()
         pb1.SizeMode = PictureBoxSizeMode.StretchImage
-        pb1.Image.Save((Application.StartupPath + "\temp.dat"), System.Drawing.Imaging.ImageFormat.Jpeg)
+        pb1.Image.Save(Application.StartupPath + "\temp.dat", System.Drawing.Imaging.ImageFormat.Jpeg)
         str = op1.FileName
         idno = 1
     End Sub
@@ -442,11 +442,8 @@ Public Class frmOrganiza
 
                 con.Open()
 
-                Dim y As Object
                 ' "DELETE * FROM" is accepted by Access SQL.
-                y = "DELETE * FROM Contatos WHERE nome = ?"
-
-                Dim xcmd As New OleDbCommand(y, con)
+                Dim xcmd As New OleDbCommand("DELETE * FROM Contatos WHERE nome = ?", con)
                 xcmd.Parameters.AddWithValue("@nome", Convert.ToString(cb1.SelectedItem))
                 xcmd.ExecuteNonQuery()
                 MsgBox("Registro excluído com sucesso")
@@ -482,10 +479,7 @@ Public Class frmOrganiza
 
             con.Open()
 
-            Dim v As Object
-            v = "DELETE * FROM Contatos WHERE nome = ?"
-
-            Dim cmd As New OleDbCommand(v, con)
+            Dim cmd As New OleDbCommand("DELETE * FROM Contatos WHERE nome = ?", con)
             cmd.Parameters.AddWithValue("@nome", Convert.ToString(cb1.SelectedItem))
             cmd.ExecuteNonQuery()
             MsgBox("Registro excluido com sucesso")
