@@ -193,7 +193,7 @@ Public Class frmOrganiza
             cmd.Parameters.AddWithValue("@nome", Convert.ToString(cb1.SelectedItem))
 
             Dim dr As OleDbDataReader
-            Dim img() As Byte
+            Dim photo() As Byte
 
             dr = cmd.ExecuteReader()
 
@@ -205,12 +205,12 @@ Public Class frmOrganiza
             tb4.Text = dr("celular")
             tb5.Text = dr("email")
             tb6.Text = dr("nascimento")
-            img = dr("imagem")
+            photo = dr("imagem")
 
             ' GDI+ needs the stream to stay open for as long as the image made from it is in use.
-            Dim ms As New MemoryStream(img)
+            Dim ms As New MemoryStream(photo)
 
-            If img.Length = 0 Then
+            If photo.Length = 0 Then
                 pb1.Image = pb1.InitialImage
             Else
                 pb1.Image = Image.FromStream(ms)
@@ -301,33 +301,33 @@ Public Class frmOrganiza
                     tempValue()
 
                     Dim fs As New FileStream(Application.StartupPath + "\temp.dat", FileMode.Open)
-                    Dim arr(fs.Length - 1) As Byte
+                    Dim photo(fs.Length - 1) As Byte
                     Dim SQL As String
-                    Dim mn As OleDbCommand
-                    Dim p1 As OleDbParameter
+                    Dim cmd As OleDbCommand
+                    Dim param As OleDbParameter
 
-                    fs.Read(arr, 0, arr.Length)
+                    fs.Read(photo, 0, photo.Length)
                     fs.Close()
 
                     ' OleDb binds ? placeholders by position and ignores parameter names, so
                     ' parameters must be added in column order.
                     SQL = "INSERT INTO Contatos(nome,endereco,fone,celular,email,nascimento,[imagem])" + "VALUES(?,?,?,?,?,?, ?)"
-                    mn = New OleDbCommand(SQL, con)
-                    mn.Parameters.AddWithValue("@nome", tb1.Text)
-                    mn.Parameters.AddWithValue("@endereco", tb2.Text)
-                    mn.Parameters.AddWithValue("@fone", tb3.Text)
-                    mn.Parameters.AddWithValue("@celular", tb4.Text)
-                    mn.Parameters.AddWithValue("@email", tb5.Text)
-                    mn.Parameters.AddWithValue("@nascimento", tb6.Text)
+                    cmd = New OleDbCommand(SQL, con)
+                    cmd.Parameters.AddWithValue("@nome", tb1.Text)
+                    cmd.Parameters.AddWithValue("@endereco", tb2.Text)
+                    cmd.Parameters.AddWithValue("@fone", tb3.Text)
+                    cmd.Parameters.AddWithValue("@celular", tb4.Text)
+                    cmd.Parameters.AddWithValue("@email", tb5.Text)
+                    cmd.Parameters.AddWithValue("@nascimento", tb6.Text)
                     ' The photo bytes go in as a long binary value, with Size equal to the byte
                     ' count.
-                    p1 = New OleDbParameter("@picture", OleDbType.LongVarBinary)
-                    p1.Value = arr
-                    p1.Size = arr.Length
+                    param = New OleDbParameter("@picture", OleDbType.LongVarBinary)
+                    param.Value = photo
+                    param.Size = photo.Length
 
-                    mn.Parameters.Add(p1)
+                    cmd.Parameters.Add(param)
                     con.Open()
-                    mn.ExecuteNonQuery()
+                    cmd.ExecuteNonQuery()
                     MsgBox("dados salvos com sucesso")
                     ' temp.dat is rewritten by tempValue or op1_FileOk before the next save reads
                     ' it.
@@ -353,12 +353,12 @@ Public Class frmOrganiza
                     tempValue()
 
                     Dim fs As New FileStream(Application.StartupPath + "\temp.dat", FileMode.Open)
-                    Dim arr(fs.Length - 1) As Byte
+                    Dim photo(fs.Length - 1) As Byte
                     Dim SQL As String
                     Dim cmd As OleDbCommand
                     Dim param As OleDbParameter
 
-                    fs.Read(arr, 0, arr.Length)
+                    fs.Read(photo, 0, photo.Length)
                     fs.Close()
 
                     SQL = "UPDATE Contatos SET nome=?,endereco=?,fone=?,celular=?,email=?,nascimento=?,[imagem]=? WHERE  nome=?"
@@ -370,8 +370,8 @@ Public Class frmOrganiza
                     cmd.Parameters.AddWithValue("@email", tb5.Text)
                     cmd.Parameters.AddWithValue("@nascimento", tb6.Text)
                     param = New OleDbParameter("@Imagem", OleDbType.LongVarBinary)
-                    param.Value = arr
-                    param.Size = arr.Length
+                    param.Value = photo
+                    param.Size = photo.Length
 
                     cmd.Parameters.Add(param)
                     ' The WHERE placeholder comes last, so this parameter must be added after the
@@ -430,10 +430,10 @@ Public Class frmOrganiza
     ''' Deletes every row whose nome matches the selection, after a Yes/No prompt.
     ''' </summary>
     Private Sub dbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dbtn.Click
-        Dim i As Integer
-        i = MsgBox("Deseja excluir o registro ? ", MsgBoxStyle.YesNo)
+        Dim ret As Integer
+        ret = MsgBox("Deseja excluir o registro ? ", MsgBoxStyle.YesNo)
 
-        If i = MsgBoxResult.Yes Then
+        If ret = MsgBoxResult.Yes Then
             Try
 
                 If (con.State = ConnectionState.Open) Then
@@ -443,9 +443,9 @@ Public Class frmOrganiza
                 con.Open()
 
                 ' "DELETE * FROM" is accepted by Access SQL.
-                Dim xcmd As New OleDbCommand("DELETE * FROM Contatos WHERE nome = ?", con)
-                xcmd.Parameters.AddWithValue("@nome", Convert.ToString(cb1.SelectedItem))
-                xcmd.ExecuteNonQuery()
+                Dim cmd As New OleDbCommand("DELETE * FROM Contatos WHERE nome = ?", con)
+                cmd.Parameters.AddWithValue("@nome", Convert.ToString(cb1.SelectedItem))
+                cmd.ExecuteNonQuery()
                 MsgBox("Registro excluído com sucesso")
                 cb1.Items.Clear()
                 limpaFormulario()
